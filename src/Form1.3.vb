@@ -467,7 +467,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'サイズと位置を取得して設定する
         Dim subHKCU As RegistryKey
@@ -645,7 +645,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 
         ' Webブラウザの読み込みを中止
         AxWebBrowser1.Navigate("about:blank")
@@ -691,7 +691,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
 
         'PictureBoxの表示位置を合わせる
         '*******************************
@@ -777,7 +777,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = System.Windows.Forms.Keys.F1 Then
             openHelp()

@@ -85,14 +85,14 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ButtonReflect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReflect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReflect.Click
 
         '突然変異を生成する
         Call reflect()
 
     End Sub
 
-    Private Sub CheckBoxTimer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxTimer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTimer.CheckedChanged
 
         Me.ButtonReflect.Enabled = Not (Me.CheckBoxTimer.Checked)
 
@@ -134,18 +134,18 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBoxURL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxURL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxURL.Click
         ' Only the first click after gaining focus selects the whole URL. Later clicks place the
         ' caret normally until focus is lost.
         If TextBoxURLSelectFlg = False Then Me.TextBoxURL.SelectAll()
         TextBoxURLSelectFlg = True
     End Sub
 
-    Private Sub TextBoxURL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxURL_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxURL.LostFocus
         TextBoxURLSelectFlg = False
     End Sub
 
-    Private Sub TextBoxURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxURL.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             Call browserMove()
@@ -153,7 +153,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' While minimized the tick does no work and leaves the interval unchanged, so the timer
         ' keeps firing at the last rate.
@@ -198,7 +198,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub AxWebBrowser1_DocumentComplete(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent)
+    Private Sub AxWebBrowser1_DocumentComplete(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_DocumentCompleteEvent) Handles AxWebBrowser1.DocumentComplete
         ' The box is overwritten after every completed document, so text the user typed but did
         ' not navigate to is replaced.
         Me.TextBoxURL.Text = AxWebBrowser1.LocationURL
@@ -212,15 +212,15 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ButtonMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMove.Click
         Call browserMove()
     End Sub
 
-    Private Sub ButtonHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
         Call browserHome()
     End Sub
 
-    Private Sub ButtonForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonForward.Click
         Call browserForward()
     End Sub
 
@@ -228,13 +228,17 @@ Partial Public Class Form1
         Call browserBack()
     End Sub
 
-    Private Sub ButtonReload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReload.Click
         ' This reloads whatever is in the text box, which may differ from the loaded page if the
         ' text was edited.
         Me.AxWebBrowser1.Navigate(Me.TextBoxURL.Text)
     End Sub
 
-    Private Sub AxWebBrowser1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click
+        Me.AxWebBrowser1.Stop()
+    End Sub
+
+    Private Sub AxWebBrowser1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWebBrowser1.HandleDestroyed
         ' The form closes once the browser control's handle is gone.
         Me.Close()
     End Sub
@@ -260,7 +264,7 @@ Partial Public Class Form1
         End Select
     End Sub
 
-    Private Sub MItemFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemFileOpen.Click
         Dim openDialog As New OpenFileDialog
         Dim tmpTimerFlg As Boolean
         Dim tmpDialogResult As DialogResult
@@ -297,7 +301,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MItemFileSaveBefore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemFileSaveBefore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemFileSaveBefore.Click
 
         Dim saveDialog As New SaveFileDialog
         Dim tmpTimerFlg As Boolean
@@ -334,7 +338,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MItemFileSaveAfter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemFileSaveAfter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemFileSaveAfter.Click
 
         Dim saveDialog As New SaveFileDialog
         Dim tmpTimerFlg As Boolean
@@ -368,23 +372,23 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MItemFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemFileClose.Click
         Me.Close()
     End Sub
 
-    Private Sub MItemViewTransGray_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemViewTransGray_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemViewTransGray.Click
         Call setMItemViewTrans(0)
     End Sub
 
-    Private Sub MItemViewTrans1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemViewTrans1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemViewTrans1.Click
         Call setMItemViewTrans(1)
     End Sub
 
-    Private Sub MItemViewTrans2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemViewTrans2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemViewTrans2.Click
         Call setMItemViewTrans(2)
     End Sub
 
-    Private Sub MItemViewTrans3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemViewTrans3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemViewTrans3.Click
         Call setMItemViewTrans(3)
     End Sub
 
@@ -464,7 +468,7 @@ Partial Public Class Form1
         Call browserHome()
     End Sub
 
-    Private Sub MItemHelpVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MItemHelpVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemHelpVersion.Click
 
         Dim helpForm As New FormHelp
 
@@ -489,7 +493,7 @@ Partial Public Class Form1
     Private timerSt, timerFin As Long
     Private timerSpan As Short
     Private calcSpeed As Short
-    Public calcSpeedRatio As Short
+    Public calcSpeedRatio As Short = 1
     Private browserBtStatusBack, browserBtStatusForward As Boolean
     Private stCalcNow, stCalcWait, stCalcInterval1, stCalcInterval2 As String
     Private helpFileName As String

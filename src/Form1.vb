@@ -41,7 +41,60 @@ Partial Public Class Form1
     Friend WithEvents MItemViewSpeed As System.Windows.Forms.MenuItem
     Friend WithEvents MItemViewSpeedH As System.Windows.Forms.MenuItem
     Friend WithEvents MItemViewSpeedL As System.Windows.Forms.MenuItem
+    Friend WithEvents LabelAddress As System.Windows.Forms.Label
+    Friend WithEvents StatusBar1 As System.Windows.Forms.StatusBar
+    Friend WithEvents LabelTitleLeft As System.Windows.Forms.Label
+    Friend WithEvents LabelTitleRight As System.Windows.Forms.Label
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MItemFile As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemFileClose As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemView As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemViewTrans As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemHelpVersion As System.Windows.Forms.MenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        MyBase.New()
+
+        ' SizeChanged fires inside InitializeComponent, and setImage then makes memoryImage with
+        ' mygraphics after disposing the one before it.
+        mygraphics = Me.CreateGraphics()
+        memoryImage = New Bitmap(1, 1)
+
+        InitializeComponent()
+    End Sub
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 #End Region
+
+    Private pbImage As Bitmap
+    Private pbGraphics As Graphics
+    Private mygraphics As Graphics
+    Private reflectingFlg As Boolean
+
+    ' Form1's own record of the addresses the browser was sent to or has shown.
+    Private urlHist As New System.Collections.Generic.List(Of String)
+
+    Private Sub addHist(ByVal url As String)
+        If urlHist.Count = 0 OrElse urlHist(urlHist.Count - 1) <> url Then urlHist.Add(url)
+    End Sub
+
+    ' True when the address differs from the one recorded before it, which is when Back becomes
+    ' usable. The address is recorded too.
+    Private Function IsURLChanged(ByVal url As String) As Boolean
+        addHist(url)
+        Return urlHist.Count > 1
+    End Function
 
 
 End Class
