@@ -402,6 +402,11 @@ Partial Public Class Form1
             ' PictureBox image changes.
             pbGraphics = Graphics.FromImage(pbImage)
 
+            ' Under Mono a window's Graphics keeps the size the window had when it was made, so
+            ' it is made again for the capture to cover the whole client area.
+            mygraphics.Dispose()
+            mygraphics = Me.CreateGraphics()
+
             'For Transformed bitmap
             memoryImage.Dispose()
             ' memoryImage must already exist, because it is disposed before being replaced. It is

@@ -77,6 +77,12 @@ Partial Public Class Form1
     End Sub
 #End Region
 
+    ' Under Mono the window takes its size on the screen only once it is shown, and a window's
+    ' Graphics keeps the size the window had when it was made: setImage makes mygraphics again.
+    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        setImage()
+    End Sub
+
     Private pbImage As Bitmap
     Private pbGraphics As Graphics
     Private mygraphics As Graphics
