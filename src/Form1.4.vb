@@ -239,8 +239,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AxWebBrowser1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWebBrowser1.HandleDestroyed
-        ' The form closes once the browser control's handle is gone.
-        Me.Close()
+        ' The form closes once the browser control's handle is gone; under Mono that also
+        ' happens while the form is being disposed, when closing again would recurse.
+        If Not Me.Disposing Then Me.Close()
     End Sub
 
     Private Sub ComboBoxTransFilter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxTransFilter.SelectedIndexChanged

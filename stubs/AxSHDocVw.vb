@@ -96,16 +96,23 @@ Namespace Global.AxSHDocVw
                 ' Not a picture: the page shows its address.
             End Try
             shownURL = URL
-            Invalidate()
+            ' Drawn at once, so that the page is on the screen when DocumentComplete is raised.
+            Using g As Graphics = CreateGraphics()
+                DrawPage(g)
+            End Using
             RaiseEvent DocumentComplete(Me, New DWebBrowserEvents2_DocumentCompleteEvent(URL))
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            e.Graphics.Clear(Color.White)
+            DrawPage(e.Graphics)
+        End Sub
+
+        Private Sub DrawPage(ByVal g As Graphics)
+            g.Clear(Color.White)
             If picture Is Nothing Then
-                e.Graphics.DrawString(shownURL, Font, Brushes.Black, 0, 0)
+                g.DrawString(shownURL, Font, Brushes.Black, 0, 0)
             Else
-                e.Graphics.DrawImage(picture, 0, 0, picture.Width, picture.Height)
+                g.DrawImage(picture, 0, 0, picture.Width, picture.Height)
             End If
         End Sub
 

@@ -8,8 +8,21 @@ Imports System.Runtime.InteropServices
 
 Public Module ModuleTransparent
 
-    <DllImport("gdi32")> _
+    <DllImport("gdi32", EntryPoint:="BitBlt")> _
+    Private Function GdiBitBlt(ByVal hDestDC As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As IntPtr, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
+    End Function
+    <DllImport("libcairo.so.2")> _
+    Private Function cairo_get_target(ByVal context As IntPtr) As IntPtr
+    End Function
+    <DllImport("libcairo.so.2")> _
+    Private Sub cairo_surface_mark_dirty(ByVal surface As IntPtr)
+    End Sub
+
+    ' An HDC here is the libgdiplus graphics itself, whose cairo context follows its first field.
+    ' cairo keeps what it last read of a window, so the source is marked changed before each copy.
     Public Function BitBlt(ByVal hDestDC As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As IntPtr, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
+        cairo_surface_mark_dirty(cairo_get_target(Marshal.ReadIntPtr(hSrcDC, IntPtr.Size)))
+        Return GdiBitBlt(hDestDC, x, y, nWidth, nHeight, hSrcDC, xSrc, ySrc, dwRop)
     End Function
 
     <StructLayout(LayoutKind.Sequential)> _
