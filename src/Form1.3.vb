@@ -615,10 +615,12 @@ Partial Public Class Form1
             'カラーモード
             oModeKey = subHKCU.GetValue("Mode", CInt(0))
             ' Any Mode value other than 0 or 1 leaves the current radio selection unchanged.
+            ' Select checks a radio button only through the focus, which Mono does not give it
+            ' here, so the mode is checked directly.
             If oModeKey = 0 Then
-                RadioButtonBroMode.Select()
+                RadioButtonBroMode.Checked = True
             ElseIf oModeKey = 1 Then
-                RadioButtonTransMode.Select()
+                RadioButtonTransMode.Checked = True
             End If
             'リアルタイムで行うか
             CheckBoxTimer.Checked = CBool(subHKCU.GetValue("RealTime", False))
@@ -637,7 +639,7 @@ Partial Public Class Form1
 
         Else
 
-            RadioButtonBroMode.Select()
+            RadioButtonBroMode.Checked = True
             AxWebBrowser1.Navigate(Command)
             Me.TextBoxURL.Text = Command
 
