@@ -17,4 +17,27 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ResizingLaysOutTheHalvesAgainAndRemakesTheImages()
+        Dim form As ColorDoctor.Form1 = StartForm()
+        Try
+            form.ButtonReflect.PerformClick()
+            Assert.True(form.MItemFileSaveAfter.Enabled)
+            form.ClientSize = New Size(1000, 700)
+            Pump(200)
+            For Each half As Control In {form.AxWebBrowser1, form.PanelTransparent, form.PictureBoxTransImage, form.LabelTitleLeft, form.LabelTitleRight}
+                Assert.Equal(496, half.Width)
+            Next
+            Assert.Equal(504, form.PictureBoxTransImage.Left)
+            Assert.Equal(504, form.LabelTitleRight.Left)
+            Assert.Equal(700 - form.StatusBar1.Height, form.PictureBoxTransImage.Bottom)
+            Assert.Equal(form.PictureBoxTransImage.Size, form.PictureBoxTransImage.Image.Size)
+            Assert.Equal(form.PanelTransparent.Size, CType(Field(form, "memoryImage"), Bitmap).Size)
+            Assert.False(form.MItemFileSaveBefore.Enabled)
+            Assert.False(form.MItemFileSaveAfter.Enabled)
+        Finally
+            CloseForm(form)
+        End Try
+    End Sub
+
 End Class
