@@ -63,7 +63,6 @@ Public Class ReflectTests
             Assert.True(form.MItemFileSaveBefore.Enabled)
             Assert.True(form.MItemFileSaveAfter.Enabled)
 
-            Dim cancelled As String = IO.Path.Combine(folder, "cancelled.png")
             Dim types As String = AnswerFileDialog(Nothing, 3, Sub() form.MItemFileSaveAfter.PerformClick())
             Assert.Equal("Bitmap (*.bmp)|JPEG (*.jpg)|PNG (*.png)|TIFF (*.tif)|GIF (*.gif)", types)
             Assert.Empty(IO.Directory.GetFiles(folder))

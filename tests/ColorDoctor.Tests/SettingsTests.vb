@@ -2,13 +2,6 @@ Imports Microsoft.Win32
 
 Public Class SettingsTests
 
-    Private Shared Function OnScreen(ByVal p As Point) As Integer
-        Using shot As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(shot)
-            g.CopyFromScreen(p.X, p.Y, 0, 0, New Size(1, 1))
-            Return shot.GetPixel(0, 0).ToArgb()
-        End Using
-    End Function
-
     <Fact>
     Public Sub CloseKeepsTheSettingsAndTheNextStartRestoresThem()
         Dim form As ColorDoctor.Form1 = StartForm()
@@ -47,7 +40,7 @@ Public Class SettingsTests
             End Using
             Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & GetType(ColorDoctor.Form1).Assembly.Location & """") With {.UseShellExecute = False})
                 Try
-                    Assert.True(WaitFor(Function() OnScreen(inPanel) = Color.Black.ToArgb()))
+                    Assert.True(WaitFor(Function() OnScreen(inPanel).ToArgb() = Color.Black.ToArgb()))
                 Finally
                     program.Kill()
                 End Try

@@ -1,14 +1,5 @@
 Public Class TransparentTests
 
-    ' What lies on the screen at a point of a control.
-    Private Shared Function OnScreen(ByVal control As Control, ByVal x As Integer, ByVal y As Integer) As Color
-        Using shot As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(shot)
-            Dim p As Point = control.PointToScreen(New Point(x, y))
-            g.CopyFromScreen(p.X, p.Y, 0, 0, New Size(1, 1))
-            Return shot.GetPixel(0, 0)
-        End Using
-    End Function
-
     ' A red window, beneath the program's window.
     Private Shared Function RedBeneath() As Form
         Dim red As New Form With {.FormBorderStyle = FormBorderStyle.None, .BackColor = Color.Red, .StartPosition = FormStartPosition.Manual, .Location = Point.Empty, .Size = New Size(1280, 1024)}
@@ -23,7 +14,7 @@ Public Class TransparentTests
         Dim form As ColorDoctor.Form1 = StartForm()
         Try
             Dim panel As Control = form.PanelTransparent
-            Assert.Equal(Color.White.ToArgb(), OnScreen(panel, 100, 100).ToArgb())
+            Assert.Equal(Color.White.ToArgb(), OnScreen(panel.PointToScreen(New Point(100, 100))).ToArgb())
             form.MItemViewModeTrans.PerformClick()
             Pump(300)
             Assert.True(form.RadioButtonTransMode.Checked)
@@ -34,7 +25,7 @@ Public Class TransparentTests
                 Assert.False(button.Enabled, button.Name)
             Next
             Assert.False(form.MItemFileOpen.Enabled)
-            Assert.Equal(Color.Red.ToArgb(), OnScreen(panel, 100, 100).ToArgb())
+            Assert.Equal(Color.Red.ToArgb(), OnScreen(panel.PointToScreen(New Point(100, 100))).ToArgb())
 
             form.ButtonReflect.PerformClick()
             Assert.Equal(Color.FromArgb(76, 76, 76).ToArgb(), CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(100, 100).ToArgb())
@@ -45,7 +36,7 @@ Public Class TransparentTests
             ' A larger window: the hole is cut again where the panel now reaches.
             form.ClientSize = New Size(form.ClientSize.Width + 200, form.ClientSize.Height + 150)
             Pump(300)
-            Assert.Equal(Color.Red.ToArgb(), OnScreen(panel, panel.Width - 20, panel.Height - 20).ToArgb())
+            Assert.Equal(Color.Red.ToArgb(), OnScreen(panel.PointToScreen(New Point(panel.Width - 20, panel.Height - 20))).ToArgb())
         Finally
             CloseForm(form)
             red.Close()
@@ -70,8 +61,8 @@ Public Class TransparentTests
             Assert.False(form.ButtonForward.Enabled)
             Assert.True(form.ButtonStop.Enabled AndAlso form.ButtonReload.Enabled AndAlso form.ButtonHome.Enabled)
             Assert.True(form.MItemFileOpen.Enabled)
-            Assert.Equal(Color.Lime.ToArgb(), OnScreen(form.AxWebBrowser1, 5, 5).ToArgb())
-            Assert.Equal(Color.White.ToArgb(), OnScreen(form.AxWebBrowser1, 100, 100).ToArgb())
+            Assert.Equal(Color.Lime.ToArgb(), OnScreen(form.AxWebBrowser1.PointToScreen(New Point(5, 5))).ToArgb())
+            Assert.Equal(Color.White.ToArgb(), OnScreen(form.AxWebBrowser1.PointToScreen(New Point(100, 100))).ToArgb())
         Finally
             CloseForm(form)
             red.Close()

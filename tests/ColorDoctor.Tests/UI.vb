@@ -58,6 +58,14 @@ Friend Module UI
         Return path
     End Function
 
+    ' What lies on the screen at a point.
+    Friend Function OnScreen(ByVal p As Point) As Color
+        Using shot As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(shot)
+            g.CopyFromScreen(p.X, p.Y, 0, 0, New Size(1, 1))
+            Return shot.GetPixel(0, 0)
+        End Using
+    End Function
+
     Friend Sub Visit(ByVal form As ColorDoctor.Form1, ByVal address As String)
         form.TextBoxURL.Text = address
         form.ButtonMove.PerformClick()
