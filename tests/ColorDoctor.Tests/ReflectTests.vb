@@ -2,10 +2,6 @@ Imports System.Drawing.Imaging
 
 Public Class ReflectTests
 
-    Private Shared Function Reflected(ByVal form As ColorDoctor.Form1, ByVal x As Integer, ByVal y As Integer) As Color
-        Return CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(x, y)
-    End Function
-
     Private Shared Sub AssertColour(ByVal r As Integer, ByVal g As Integer, ByVal b As Integer, ByVal actual As Color)
         Assert.Equal(Color.FromArgb(255, r, g, b).ToArgb(), actual.ToArgb())
     End Sub

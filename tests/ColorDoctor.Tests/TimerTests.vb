@@ -2,10 +2,6 @@ Imports System.Reflection
 
 Public Class TimerTests
 
-    Private Shared Function Reflected(ByVal form As ColorDoctor.Form1) As Integer
-        Return CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(5, 5).G
-    End Function
-
     <Fact>
     Public Sub RealTimeKeepsFollowingTheBrowserUntilUnticked()
         Dim form As ColorDoctor.Form1 = StartForm()
@@ -18,9 +14,9 @@ Public Class TimerTests
             Assert.False(form.RadioButtonBroMode.Enabled OrElse form.RadioButtonTransMode.Enabled OrElse form.MItemViewMode.Enabled OrElse form.MItenViewTrans.Enabled)
             Assert.False(form.MaximizeBox)
             Assert.Equal("Calculating", form.SBPCalcStatus.Text)
-            Assert.True(WaitFor(Function() Reflected(form) = 76))
+            Assert.True(WaitFor(Function() Reflected(form, 5, 5).G = 76))
             Visit(form, MakePicture("green", Color.Lime))
-            Assert.True(WaitFor(Function() Reflected(form) = 149))
+            Assert.True(WaitFor(Function() Reflected(form, 5, 5).G = 149))
             Assert.Matches("^convert with \d+ms interval$", form.SBPCalcSpeed.Text)
 
             form.MItemViewTimer.PerformClick()

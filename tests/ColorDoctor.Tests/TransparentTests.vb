@@ -28,10 +28,10 @@ Public Class TransparentTests
             Assert.Equal(Color.Red.ToArgb(), OnScreen(panel.PointToScreen(New Point(100, 100))).ToArgb())
 
             form.ButtonReflect.PerformClick()
-            Assert.Equal(Color.FromArgb(76, 76, 76).ToArgb(), CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(100, 100).ToArgb())
+            Assert.Equal(Color.FromArgb(76, 76, 76).ToArgb(), Reflected(form, 100, 100).ToArgb())
             form.ComboBoxTransFilter.SelectedIndex = 1
             form.ButtonReflect.PerformClick()
-            Assert.Equal(Color.FromArgb(150, 135, 38).ToArgb(), CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(100, 100).ToArgb())
+            Assert.Equal(Color.FromArgb(150, 135, 38).ToArgb(), Reflected(form, 100, 100).ToArgb())
 
             ' A larger window: the hole is cut again where the panel now reaches.
             form.ClientSize = New Size(form.ClientSize.Width + 200, form.ClientSize.Height + 150)

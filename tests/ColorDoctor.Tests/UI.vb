@@ -58,6 +58,11 @@ Friend Module UI
         Return path
     End Function
 
+    ' A pixel of the right pane's image.
+    Friend Function Reflected(ByVal form As ColorDoctor.Form1, ByVal x As Integer, ByVal y As Integer) As Color
+        Return CType(form.PictureBoxTransImage.Image, Bitmap).GetPixel(x, y)
+    End Function
+
     ' What lies on the screen at a point.
     Friend Function OnScreen(ByVal p As Point) As Color
         Using shot As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(shot)
