@@ -31,6 +31,8 @@ Public Class StartTests
             Assert.Equal(504, form.PictureBoxTransImage.Left)
             Assert.Equal(504, form.LabelTitleRight.Left)
             Assert.Equal(700 - form.StatusBar1.Height, form.PictureBoxTransImage.Bottom)
+            Assert.Equal(New Rectangle(0, 700 - form.StatusBar1.Height, 1000, form.StatusBar1.Height), form.StatusBar1.Bounds)
+            Assert.True(form.StatusBar1.Bounds.Contains(form.ProgressBarTransTime.Bounds))
             Assert.Equal(form.PictureBoxTransImage.Size, form.PictureBoxTransImage.Image.Size)
             Assert.Equal(form.PanelTransparent.Size, CType(Field(form, "memoryImage"), Bitmap).Size)
             Assert.False(form.MItemFileSaveBefore.Enabled)
