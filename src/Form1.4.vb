@@ -486,7 +486,12 @@ Partial Public Class Form1
     Private Sub openHelp()
 
         ' The help file is looked up in the program's folder, not the current directory.
-        System.Diagnostics.Process.Start(Application.StartupPath & "\" & helpFileName)
+        ' Mono cannot start a document itself, so there xdg-open opens it.
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            System.Diagnostics.Process.Start(Application.StartupPath & "\" & helpFileName)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", """" & IO.Path.Combine(Application.StartupPath, helpFileName) & """")
+        End If
 
     End Sub
 

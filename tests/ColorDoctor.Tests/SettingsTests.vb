@@ -88,4 +88,31 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub HelpHandsTheHelpFileToXdgOpenAndTheProgramGoesOn()
+        ' A stand-in xdg-open, first on the PATH, writes down the file that it is given.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ColorDoctorTest_xdg")
+        Dim record As String = IO.Path.Combine(folder, "opened")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.Delete(record)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > '" & record & "'" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & IO.Path.PathSeparator & path)
+        Dim form As ColorDoctor.Form1 = StartForm()
+        Try
+            form.MItemHelpHelp.PerformClick()
+            Assert.True(WaitFor(Function() IO.File.Exists(record)))
+            Dim opened As String = IO.File.ReadAllText(record)
+            ' In here the program's folder is the test host's; the help file is built beside the program, in the tests' folder.
+            Assert.Equal(IO.Path.Combine(Application.StartupPath, "ColorDoctor.chm"), opened)
+            Assert.True(IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ColorDoctor.chm")))
+            Pump(200)
+            Assert.False(form.IsDisposed)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+            CloseForm(form)
+        End Try
+    End Sub
+
 End Class
