@@ -52,6 +52,7 @@ Partial Public Class Form1
 
         Dim SourceG As IntPtr
         Dim DesiredG As IntPtr
+        Dim DisplayDC As IntPtr
         Dim SourceGraphics As Graphics
         Dim DestGraphics As Graphics
 
@@ -84,6 +85,7 @@ Partial Public Class Form1
             ' Both HDCs must be released before memoryImage or mygraphics are drawn through GDI+
             ' again.
             LBitMapG.ReleaseHdc(DesiredG)
+            LBitMapG.Dispose()
 
             If CheckBoxTimer.Checked = False Then
                 ' Progress is shown only when the timer is off, and this 20 is the starting point
@@ -97,9 +99,9 @@ Partial Public Class Form1
             DestGraphics = Graphics.FromImage(memoryImage)
 
             'BitBlt用ハンドル生成
-            SourceG = CreateDC("DISPLAY", vbNullString, vbNullString, Nothing)
+            DisplayDC = CreateDC("DISPLAY", vbNullString, vbNullString, Nothing)
 
-            SourceGraphics = Graphics.FromHdc(SourceG)
+            SourceGraphics = Graphics.FromHdc(DisplayDC)
             Bmp = New Bitmap(PanelTransparent.Size.Width, PanelTransparent.Size.Height, SourceGraphics)
 
             SourceG = SourceGraphics.GetHdc()
@@ -120,6 +122,9 @@ Partial Public Class Form1
             'ハンドルを解放する
             SourceGraphics.ReleaseHdc(SourceG)
             DestGraphics.ReleaseHdc(DesiredG)
+            SourceGraphics.Dispose()
+            DestGraphics.Dispose()
+            DeleteDC(DisplayDC)
 
             Bmp.Dispose()
 
@@ -396,6 +401,11 @@ Partial Public Class Form1
             ' This is skipped while minimized, because the client size can be zero and a Bitmap
             ' with a zero dimension throws.
             PictureBoxTransImage.Image = New Bitmap(PictureBoxTransImage.Width, PictureBoxTransImage.Height)
+            ' The picture and its Graphics from before are released; the first call has none.
+            If Not pbGraphics Is Nothing Then
+                pbGraphics.Dispose()
+                pbImage.Dispose()
+            End If
             'PBグラフィックス
             pbImage = PictureBoxTransImage.Image
             ' pbGraphics draws into pbImage, so both must be recreated together whenever the
@@ -662,11 +672,14 @@ Partial Public Class Form1
         subHKCU = Registry.CurrentUser.CreateSubKey("Software\Pelvitia\ColorDoctor")
 
         ' メインフォームのサイズと位置をレジストリに書き込む
-        subHKCU.SetValue("PositionLeft", Me.Left)
-        subHKCU.SetValue("PositionTop", Me.Top)
+        ' A minimized window's own bounds are those of its icon, so its normal bounds are kept.
+        Dim FormBounds As Rectangle = Me.Bounds
+        If Me.WindowState = FormWindowState.Minimized Then FormBounds = Me.RestoreBounds
+        subHKCU.SetValue("PositionLeft", FormBounds.Left)
+        subHKCU.SetValue("PositionTop", FormBounds.Top)
 
-        subHKCU.SetValue("SizeWidth", Me.Size.Width)
-        subHKCU.SetValue("SizeHeight", Me.Size.Height)
+        subHKCU.SetValue("SizeWidth", FormBounds.Width)
+        subHKCU.SetValue("SizeHeight", FormBounds.Height)
 
 
         ' Any state other than maximized, including minimized, is stored as Normal, so the next

@@ -55,7 +55,7 @@ Module ModuleColor
     'This equation is derived using
     'A Standard Default Color Space for the Internet - sRGB
     'http://www.w3.org/Graphics/Color/sRGB
-    X_D65 = 0.4142 * Rn + 0.3576 * Gn + 0.1805 * Bn
+    X_D65 = 0.4124 * Rn + 0.3576 * Gn + 0.1805 * Bn
     Y_D65 = 0.2126 * Rn + 0.7152 * Gn + 0.0722 * Bn
     Z_D65 = 0.0193 * Rn + 0.1192 * Gn + 0.9505 * Bn
 

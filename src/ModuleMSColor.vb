@@ -41,10 +41,11 @@ Module ModuleMSColor
     ''' <summary>
     ''' One remembered input and result per table, so alternating between the three conversions
     ''' does not evict the others' entries. Only the single most recent input per table is kept.
+    ''' The inputs stay without a value until the first conversion, so none matches before then.
     ''' </summary>
-    Private prevColor1 As New Color
-    Private prevColor2 As New Color
-    Private prevColor3 As New Color
+    Private prevColor1 As Color?
+    Private prevColor2 As Color?
+    Private prevColor3 As Color?
     Private prevResult1 As Color
     Private prevResult2 As Color
     Private prevResult3 As Color
@@ -588,7 +589,7 @@ Module ModuleMSColor
         transTable2(0, 3, 0) = Color.FromArgb(255, 163, 126, 37)
         transTable2(1, 3, 0) = Color.FromArgb(255, 165, 134, 0)
         transTable2(2, 3, 0) = Color.FromArgb(255, 172, 132, 33)
-        transTable2(3, 3, 0) = Color.FromArgb(255, 166, 149, 0)
+        transTable2(3, 3, 0) = Color.FromArgb(255, 185, 141, 30)
         transTable2(4, 3, 0) = Color.FromArgb(255, 202, 154, 0)
         transTable2(5, 3, 0) = Color.FromArgb(255, 223, 170, 0)
         transTable2(0, 3, 1) = Color.FromArgb(255, 162, 126, 61)
@@ -842,7 +843,7 @@ Module ModuleMSColor
         transTable3(4, 3, 5) = Color.FromArgb(255, 191, 169, 182)
         transTable3(5, 3, 5) = Color.FromArgb(255, 246, 169, 181)
         transTable3(0, 4, 0) = Color.FromArgb(255, 90, 191, 205)
-        transTable3(1, 4, 0) = Color.FromArgb(255, 100, 191, 215)
+        transTable3(1, 4, 0) = Color.FromArgb(255, 100, 191, 205)
         transTable3(2, 4, 0) = Color.FromArgb(255, 130, 190, 205)
         transTable3(3, 4, 0) = Color.FromArgb(255, 171, 190, 205)
         transTable3(4, 4, 0) = Color.FromArgb(255, 217, 190, 204)

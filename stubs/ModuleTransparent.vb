@@ -34,6 +34,9 @@ Public Module ModuleTransparent
     <DllImport("gdiplus")> _
     Private Function GdipCreateFromXDrawable_linux(ByVal drawable As IntPtr, ByVal display As IntPtr, ByRef graphics As IntPtr) As Integer
     End Function
+    <DllImport("gdiplus")> _
+    Private Function GdipDeleteGraphics(ByVal graphics As IntPtr) As Integer
+    End Function
     <DllImport("libX11")> _
     Private Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
     End Function
@@ -100,6 +103,12 @@ Public Module ModuleTransparent
         If lpDriverName <> "DISPLAY" Then Return IntPtr.Zero
         GdipCreateFromXDrawable_linux(XDefaultRootWindow(OpenDisplay()), display, graphics)
         Return graphics
+    End Function
+
+    ' The device context made by CreateDC is freed with the libgdiplus graphics it is.
+    Public Function DeleteDC(ByVal hdc As IntPtr) As Integer
+        If GdipDeleteGraphics(hdc) <> 0 Then Return 0
+        Return 1
     End Function
 
     Public Function CreateRectRgn(ByVal X1 As Integer, ByVal Y1 As Integer, ByVal X2 As Integer, ByVal Y2 As Integer) As Integer

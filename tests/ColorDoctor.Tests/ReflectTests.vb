@@ -39,6 +39,12 @@ Public Class ReflectTests
             AssertColour(246, 220, 0, Reflected(form, 40, 0))
             Assert.Equal(ColorDoctor.MsRGB2RGB_1(Color.FromArgb(20, 100, 200)).ToArgb(), Reflected(form, 80, 20).ToArgb())
 
+            ' Along a row of the second table the red that comes out rises with the red that goes in.
+            form.MItemViewTrans2.PerformClick()
+            Visit(form, MakePicture("olive", Color.FromArgb(102, 153, 0), Color.FromArgb(153, 153, 0), Color.FromArgb(204, 153, 0)))
+            form.ButtonReflect.PerformClick()
+            Assert.InRange(Reflected(form, 40, 0).R, Reflected(form, 0, 0).R + 1, Reflected(form, 80, 0).R - 1)
+
             form.MItemViewTransGray.PerformClick()
             Assert.Equal(0, form.ComboBoxTransFilter.SelectedIndex)
         Finally
