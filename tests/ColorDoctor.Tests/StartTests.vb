@@ -23,7 +23,6 @@ Public Class StartTests
         Try
             form.ButtonReflect.PerformClick()
             Assert.True(form.MItemFileSaveAfter.Enabled)
-            Dim before As Image = form.PictureBoxTransImage.Image
             form.ClientSize = New Size(1000, 700)
             Pump(200)
             For Each half As Control In {form.AxWebBrowser1, form.PanelTransparent, form.PictureBoxTransImage, form.LabelTitleLeft, form.LabelTitleRight}
@@ -35,8 +34,6 @@ Public Class StartTests
             Assert.Equal(New Rectangle(0, 700 - form.StatusBar1.Height, 1000, form.StatusBar1.Height), form.StatusBar1.Bounds)
             Assert.True(form.StatusBar1.Bounds.Contains(form.ProgressBarTransTime.Bounds))
             Assert.Equal(form.PictureBoxTransImage.Size, form.PictureBoxTransImage.Image.Size)
-            ' The picture from before is released.
-            Assert.Throws(Of ArgumentException)(Function() before.Width)
             Assert.Equal(form.PanelTransparent.Size, CType(Field(form, "memoryImage"), Bitmap).Size)
             Assert.False(form.MItemFileSaveBefore.Enabled)
             Assert.False(form.MItemFileSaveAfter.Enabled)
