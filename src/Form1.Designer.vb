@@ -50,7 +50,7 @@ Partial Public Class Form1
         Me.MItemViewSpeed = New System.Windows.Forms.MenuItem
         Me.MItemViewSpeedH = New System.Windows.Forms.MenuItem
         Me.MItemViewSpeedL = New System.Windows.Forms.MenuItem
-        Me.MItenViewTrans = New System.Windows.Forms.MenuItem
+        Me.MItemViewReflect = New System.Windows.Forms.MenuItem
         Me.MenuItem2 = New System.Windows.Forms.MenuItem
         Me.MItemViewMode = New System.Windows.Forms.MenuItem
         Me.MItemViewModeBrowser = New System.Windows.Forms.MenuItem
@@ -437,7 +437,7 @@ Partial Public Class Form1
         '
         Me.MItemView.Enabled = CType(resources.GetObject("MItemView.Enabled"), Boolean)
         Me.MItemView.Index = 1
-        Me.MItemView.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MItemViewTrans, Me.MItemViewTimer, Me.MItemViewSpeed, Me.MItenViewTrans, Me.MenuItem2, Me.MItemViewMode, Me.MItemViewMove})
+        Me.MItemView.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MItemViewTrans, Me.MItemViewTimer, Me.MItemViewSpeed, Me.MItemViewReflect, Me.MenuItem2, Me.MItemViewMode, Me.MItemViewMove})
         Me.MItemView.Shortcut = CType(resources.GetObject("MItemView.Shortcut"), System.Windows.Forms.Shortcut)
         Me.MItemView.ShowShortcut = CType(resources.GetObject("MItemView.ShowShortcut"), Boolean)
         Me.MItemView.Text = resources.GetString("MItemView.Text")
@@ -534,14 +534,14 @@ Partial Public Class Form1
         Me.MItemViewSpeedL.Text = resources.GetString("MItemViewSpeedL.Text")
         Me.MItemViewSpeedL.Visible = CType(resources.GetObject("MItemViewSpeedL.Visible"), Boolean)
         '
-        'MItenViewTrans
+        'MItemViewReflect
         '
-        Me.MItenViewTrans.Enabled = CType(resources.GetObject("MItenViewTrans.Enabled"), Boolean)
-        Me.MItenViewTrans.Index = 3
-        Me.MItenViewTrans.Shortcut = CType(resources.GetObject("MItenViewTrans.Shortcut"), System.Windows.Forms.Shortcut)
-        Me.MItenViewTrans.ShowShortcut = CType(resources.GetObject("MItenViewTrans.ShowShortcut"), Boolean)
-        Me.MItenViewTrans.Text = resources.GetString("MItenViewTrans.Text")
-        Me.MItenViewTrans.Visible = CType(resources.GetObject("MItenViewTrans.Visible"), Boolean)
+        Me.MItemViewReflect.Enabled = CType(resources.GetObject("MItemViewReflect.Enabled"), Boolean)
+        Me.MItemViewReflect.Index = 3
+        Me.MItemViewReflect.Shortcut = CType(resources.GetObject("MItemViewReflect.Shortcut"), System.Windows.Forms.Shortcut)
+        Me.MItemViewReflect.ShowShortcut = CType(resources.GetObject("MItemViewReflect.ShowShortcut"), Boolean)
+        Me.MItemViewReflect.Text = resources.GetString("MItemViewReflect.Text")
+        Me.MItemViewReflect.Visible = CType(resources.GetObject("MItemViewReflect.Visible"), Boolean)
         '
         'MenuItem2
         '

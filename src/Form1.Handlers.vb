@@ -107,7 +107,7 @@ Partial Public Class Form1
         ' The move button follows the timer only outside browser mode. In browser mode it stays as
         ' it is.
         If CBool(RadioButtonBroMode.Checked) = False Then Me.ButtonMove.Enabled = Not (Me.CheckBoxTimer.Checked)
-        Me.MItenViewTrans.Enabled = Not (Me.CheckBoxTimer.Checked)
+        Me.MItemViewReflect.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.RadioButtonBroMode.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.RadioButtonTransMode.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.MItemViewTimer.Checked = Me.CheckBoxTimer.Checked
@@ -439,7 +439,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MItenViewTrans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItenViewTrans.Click
+    Private Sub MItemViewReflect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MItemViewReflect.Click
         '突然変異を生成する
         Call reflect()
     End Sub

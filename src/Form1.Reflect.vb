@@ -15,7 +15,7 @@ Partial Public Class Form1
 
         ' ボタンをロック
         ButtonReflect.Enabled = False
-        MItenViewTrans.Enabled = False
+        MItemViewReflect.Enabled = False
 
         ' リフレクト中を表す
         SBPCalcStatus.Text = stCalcNow
@@ -33,7 +33,7 @@ Partial Public Class Form1
 
         ' ボタンをロック解除
         ButtonReflect.Enabled = True
-        MItenViewTrans.Enabled = True
+        MItemViewReflect.Enabled = True
 
         ' 変換中メッセージを消す
         SBPCalcStatus.Text = ""

@@ -20,7 +20,7 @@ Partial Public Class Form1
     Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
-    Friend WithEvents MItenViewTrans As System.Windows.Forms.MenuItem
+    Friend WithEvents MItemViewReflect As System.Windows.Forms.MenuItem
     Friend WithEvents MItemViewTimer As System.Windows.Forms.MenuItem
     Friend WithEvents ProgressBarTransTime As System.Windows.Forms.ProgressBar
     Friend WithEvents LabelMode As System.Windows.Forms.Label

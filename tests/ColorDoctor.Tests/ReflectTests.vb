@@ -18,7 +18,7 @@ Public Class ReflectTests
 
             form.ComboBoxTransFilter.SelectedIndex = 1
             Assert.True(form.MItemViewTrans1.Checked)
-            form.MItenViewTrans.PerformClick()
+            form.MItemViewReflect.PerformClick()
             AssertColour(150, 135, 38, Reflected(form, 5, 5))
 
             form.MItemViewTrans2.PerformClick()

@@ -11,7 +11,7 @@ Public Class TimerTests
             Assert.True(form.MItemViewTimer.Checked)
             Assert.False(form.ButtonReflect.Enabled)
             Assert.Equal("Calculating", form.ButtonReflect.Text)
-            Assert.False(form.RadioButtonBroMode.Enabled OrElse form.RadioButtonTransMode.Enabled OrElse form.MItemViewMode.Enabled OrElse form.MItenViewTrans.Enabled)
+            Assert.False(form.RadioButtonBroMode.Enabled OrElse form.RadioButtonTransMode.Enabled OrElse form.MItemViewMode.Enabled OrElse form.MItemViewReflect.Enabled)
             Assert.False(form.MaximizeBox)
             Assert.Equal("Calculating", form.SBPCalcStatus.Text)
             Assert.True(WaitFor(Function() Reflected(form, 5, 5).G = 76))
