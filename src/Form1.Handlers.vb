@@ -53,11 +53,10 @@ Partial Public Class Form1
             Me.MItemViewModeTrans.Checked = True
 
             'Main Window
-            Dim tmpHMain As Integer = ModuleTransparent.CreateRectRgn(0, 0, Width, (Height + SystemInformation.CaptionHeight))
+            Dim tmpHMain As Integer = ModuleTransparent.CreateRectRgn(0, 0, Width, Height + SystemInformation.CaptionHeight)
 
             '境界線部分の計算
-            Dim tmpWidth As Integer = SystemInformation.FrameBorderSize.Width
-            Dim myLeft As Integer = tmpWidth + Me.PanelTransparent.Location.X + 1
+            Dim myLeft As Integer = SystemInformation.FrameBorderSize.Width + Me.PanelTransparent.Location.X + 1
             ' Window region coordinates start at the window's top-left corner, not the client
             ' area. So the caption, menu and frame border are added to the panel position, and the
             ' +1 and -1 keep the cut one pixel inside the panel edge.
@@ -67,9 +66,8 @@ Partial Public Class Form1
             Dim hPanel As Integer = ModuleTransparent.CreateRectRgn(myLeft, myTop, myRight, myBottom)
 
             '半透明部分をメインから除外する
-            Dim returnInteger As Integer = ModuleTransparent.CombineRgn(tmpHMain, tmpHMain, hPanel, 4)
-            Dim tmpIntPtr As IntPtr = CType(Me.Handle, IntPtr)
-            returnInteger = ModuleTransparent.SetWindowRgn(tmpIntPtr.ToInt32, tmpHMain, True)
+            ModuleTransparent.CombineRgn(tmpHMain, tmpHMain, hPanel, 4)
+            ModuleTransparent.SetWindowRgn(Me.Handle.ToInt32, tmpHMain, True)
             ' Only the panel region is deleted here. Once SetWindowRgn accepts tmpHMain, the
             ' system owns that region.
             ModuleTransparent.DeleteObject(hPanel)
@@ -106,7 +104,7 @@ Partial Public Class Form1
 
         ' The move button follows the timer only outside browser mode. In browser mode it stays as
         ' it is.
-        If CBool(RadioButtonBroMode.Checked) = False Then Me.ButtonMove.Enabled = Not (Me.CheckBoxTimer.Checked)
+        If RadioButtonBroMode.Checked = False Then Me.ButtonMove.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.MItemViewReflect.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.RadioButtonBroMode.Enabled = Not (Me.CheckBoxTimer.Checked)
         Me.RadioButtonTransMode.Enabled = Not (Me.CheckBoxTimer.Checked)

@@ -56,13 +56,6 @@ Partial Public Class Form1
         Dim SourceGraphics As Graphics
         Dim DestGraphics As Graphics
 
-        Dim Bmp As Bitmap
-        Dim r As Rectangle
-
-        Dim BrowserSize As System.Drawing.Size
-        Dim PictureSize As System.Drawing.Size
-        Dim PictureSizeG As System.Drawing.Size
-
 
         'キャプチャモードによってdest/srcの設定を変更
         If RadioButtonBroMode.Checked = True Then
@@ -78,7 +71,7 @@ Partial Public Class Form1
             ' The destination is shifted by minus the browser's location so that the browser's
             ' top-left lands at (0,0) of memoryImage. The width and height add the location back
             ' so that the whole browser area is still covered after the shift.
-            BitBlt(DesiredG, -AxWebBrowser1.Location.X, -AxWebBrowser1.Location.Y, AxWebBrowser1.Size.Width + AxWebBrowser1.Location.X, AxWebBrowser1.Size.Height + AxWebBrowser1.Location.Y, LBitMapWnd, 0, 0, CInt(&HCC0020))
+            BitBlt(DesiredG, -AxWebBrowser1.Location.X, -AxWebBrowser1.Location.Y, AxWebBrowser1.Size.Width + AxWebBrowser1.Location.X, AxWebBrowser1.Size.Height + AxWebBrowser1.Location.Y, LBitMapWnd, 0, 0, &HCC0020)
 
             'ハンドルを解放する
             mygraphics.ReleaseHdc(LBitMapWnd)
@@ -102,7 +95,6 @@ Partial Public Class Form1
             DisplayDC = CreateDC("DISPLAY", vbNullString, vbNullString, Nothing)
 
             SourceGraphics = Graphics.FromHdc(DisplayDC)
-            Bmp = New Bitmap(PanelTransparent.Size.Width, PanelTransparent.Size.Height, SourceGraphics)
 
             SourceG = SourceGraphics.GetHdc()
 
@@ -117,7 +109,7 @@ Partial Public Class Form1
             ' adding the form position, frame border, caption and menu height. For example, a form
             ' at (100,50) with the panel at (4,30), a border of 4, a caption of 18 and a menu of
             ' 19 reads from screen point (108,121).
-            BitBlt(DesiredG, 0, 0, PictureBoxTransImage.Size.Width, PictureBoxTransImage.Height, SourceG, Me.Location.X + PanelTransparent.Location.X + System.Windows.Forms.SystemInformation.FrameBorderSize.Width, Me.Location.Y + PanelTransparent.Location.Y + System.Windows.Forms.SystemInformation.CaptionHeight + System.Windows.Forms.SystemInformation.MenuHeight + System.Windows.Forms.SystemInformation.FrameBorderSize.Height, CInt(&HCC0020))
+            BitBlt(DesiredG, 0, 0, PictureBoxTransImage.Size.Width, PictureBoxTransImage.Height, SourceG, Me.Location.X + PanelTransparent.Location.X + System.Windows.Forms.SystemInformation.FrameBorderSize.Width, Me.Location.Y + PanelTransparent.Location.Y + System.Windows.Forms.SystemInformation.CaptionHeight + System.Windows.Forms.SystemInformation.MenuHeight + System.Windows.Forms.SystemInformation.FrameBorderSize.Height, &HCC0020)
 
             'ハンドルを解放する
             SourceGraphics.ReleaseHdc(SourceG)
@@ -125,8 +117,6 @@ Partial Public Class Form1
             SourceGraphics.Dispose()
             DestGraphics.Dispose()
             DeleteDC(DisplayDC)
-
-            Bmp.Dispose()
 
         End If
 
@@ -193,9 +183,6 @@ Partial Public Class Form1
                  New Single() {0, 0, 0, 1, 0}, _
                  New Single() {0, 0, 0, 0, 1}})
 
-        Dim TmpX As Integer
-        Dim TmpY As Integer
-
         'ImageAttributes.setColorMatrix
         IAGray.SetColorMatrix(GrayNTSC, Imaging.ColorMatrixFlag.Default, Imaging.ColorAdjustType.Bitmap)
 
@@ -203,10 +190,8 @@ Partial Public Class Form1
             ProgressBarTransTime.Value = ProgressBarTransTime.Value + 10
         End If
 
-        ' TmpX and TmpY are never assigned, so they are 0 and the source rectangle starts at the
-        ' image origin.
         pbGraphics.DrawImage(memoryImage, New Rectangle(0, 0, PanelTransparent.Size.Width, PanelTransparent.Size.Height), _
-                                 TmpX, TmpY, PanelTransparent.Size.Width, PanelTransparent.Size.Height, _
+                                 0, 0, PanelTransparent.Size.Width, PanelTransparent.Size.Height, _
                                 GraphicsUnit.Pixel, IAGray)
 
 
@@ -219,13 +204,10 @@ Partial Public Class Form1
 
     Private Sub reflectImage_red()
 
-        Dim singleBinaryThreshold As Short
         Dim i As Short
         Dim j As Short
 
         Dim tmpColor As Color
-
-        singleBinaryThreshold = CType(Int(1 / PanelTransparent.Size.Height * (100 - ProgressBarTransTime.Value)), Short)
 
         ' The loop counters are Short, so the panel height and width must stay within 32767. The
         ' pixel indices are the 1-based counters minus 1.
@@ -246,13 +228,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub reflectImage_green()
-        Dim singleBinaryThreshold As Short
         Dim i As Short
         Dim j As Short
 
         Dim tmpColor As Color
-
-        singleBinaryThreshold = CType(Int(1 / PanelTransparent.Size.Height * (100 - ProgressBarTransTime.Value)), Short)
 
         For j = 1 To PanelTransparent.Size.Height
             ProgressBarTransTime.Value = CInt(Int(j / PanelTransparent.Size.Height * 80) + 20)
@@ -267,13 +246,10 @@ Partial Public Class Form1
 
     Private Sub reflectImage_blue()
 
-        Dim singleBinaryThreshold As Short
         Dim i As Short
         Dim j As Short
 
         Dim tmpColor As Color
-
-        singleBinaryThreshold = CType(Int(1 / PanelTransparent.Size.Height * (100 - ProgressBarTransTime.Value)), Short)
 
         For j = 1 To PanelTransparent.Size.Height
             ProgressBarTransTime.Value = CInt(Int(j / PanelTransparent.Size.Height * 80) + 20)
@@ -529,7 +505,7 @@ Partial Public Class Form1
             Me.Height = System.Windows.Forms.SystemInformation.PrimaryMonitorSize.Height
         End If
 
-        Me.Text = Application.ProductName.ToString()
+        Me.Text = Application.ProductName
 
         calcSpeed = 300
 
@@ -621,9 +597,9 @@ Partial Public Class Form1
         If Not subHKCU Is Nothing Then
 
             'フィルタモード
-            ComboBoxTransFilter.SelectedIndex = CInt(subHKCU.GetValue("Filter", CInt(0)))
+            ComboBoxTransFilter.SelectedIndex = CInt(subHKCU.GetValue("Filter", 0))
             'カラーモード
-            oModeKey = subHKCU.GetValue("Mode", CInt(0))
+            oModeKey = subHKCU.GetValue("Mode", 0)
             ' Any Mode value other than 0 or 1 leaves the current radio selection unchanged.
             ' Select checks a radio button only through the focus, which Mono does not give it
             ' here, so the mode is checked directly.
@@ -772,7 +748,6 @@ Partial Public Class Form1
 
         Dim hRgn As Integer
         Dim hRgn2 As Integer
-        Dim c As Integer
 
         If RadioButtonBroMode.Checked = False Then
 
@@ -783,11 +758,11 @@ Partial Public Class Form1
             hRgn2 = CreateRectRgn(System.Windows.Forms.SystemInformation.FrameBorderSize.Width + PanelTransparent.Location.X + 1, System.Windows.Forms.SystemInformation.MenuHeight + System.Windows.Forms.SystemInformation.FrameBorderSize.Height + System.Windows.Forms.SystemInformation.CaptionHeight + PanelTransparent.Location.Y + 1, System.Windows.Forms.SystemInformation.FrameBorderSize.Width + PanelTransparent.Location.X + PanelTransparent.Size.Width - 1, System.Windows.Forms.SystemInformation.MenuHeight + System.Windows.Forms.SystemInformation.FrameBorderSize.Height + System.Windows.Forms.SystemInformation.CaptionHeight + PanelTransparent.Location.Y + PanelTransparent.Size.Height - 1)
 
             'ハンドルを合わせる 
-            c = CombineRgn(hRgn, hRgn, hRgn2, 4)
+            CombineRgn(hRgn, hRgn, hRgn2, 4)
 
 
             'ウインドウにハンドルを設定する
-            c = SetWindowRgn(Me.Handle.ToInt32(), hRgn, True)
+            SetWindowRgn(Me.Handle.ToInt32(), hRgn, True)
 
             'ハンドルを破棄する
             DeleteObject(hRgn2)
@@ -834,10 +809,9 @@ Partial Public Class Form1
 
             'ウインドウスタイルをもとに戻す
 
-            Dim myHWND As Integer
             ' Passing 0 as the region gives the window back its full rectangular shape, undoing
             ' the region set in Form1_SizeChanged.
-            myHWND = SetWindowRgn(Me.Handle.ToInt32(), 0, True)
+            SetWindowRgn(Me.Handle.ToInt32(), 0, True)
 
         End If
 
