@@ -3,7 +3,7 @@
 ''' </summary>
 Module ModuleColor
 
-  Private prevColor As Drawing.Color
+  Private prevColorRed As Drawing.Color
 
   Private prevColorGreen As Drawing.Color
 
@@ -77,7 +77,7 @@ Module ModuleColor
     'differences
     'http://www.colorsystem.com/projekte/engl/17rigg.pdf
 
-    If prevColor.Equals(inputColor) Then
+    If prevColorRed.Equals(inputColor) Then
       Return Lp
     End If
 
@@ -87,7 +87,7 @@ Module ModuleColor
     'Scale from 0 - 100 to 0 - 255
     Lp *= 2.55
 
-    prevColor = inputColor
+    prevColorRed = inputColor
 
     Return Lp
 

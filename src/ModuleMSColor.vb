@@ -218,16 +218,16 @@ Module ModuleMSColor
     ''' exactly halfway between two levels, so there is no tie rule. Channel values 0 to 25 give
     ''' 0, 26 to 76 give 51, and 230 to 255 give 255.
     ''' </summary>
-    Private Function aroundColor2(ByVal in1 As Short) As Short
+    Private Function aroundColor2(ByVal channel As Short) As Short
         ' Adding half a step (25) before flooring turns the floor into rounding. The largest
         ' sum, 255 + 25 = 280, fits a Short.
-        in1 += 25
+        channel += 25
         ' For example, 200 + 25 = 225, 225 / 51 ≈ 4.41, which floors to 4, and 4 × 51 gives
         ' 204. For 255, 280 / 51 ≈ 5.49 floors to 5, which gives 255, so the top level is
         ' reached.
-        in1 = Math.Floor(in1 / 51)
-        in1 *= 51
-        Return in1
+        channel = Math.Floor(channel / 51)
+        channel *= 51
+        Return channel
     End Function
 
     ''' <summary>
@@ -235,9 +235,9 @@ Module ModuleMSColor
     ''' integer division. Inputs 0 to 255 give 0 to 5, for example 50 → 0, 51 → 1, 254 → 4, 255
     ''' → 5.
     ''' </summary>
-    Private Function floor51(ByVal in1 As Short) As Short
-        in1 = Math.Floor(in1 / 51)
-        Return in1
+    Private Function floor51(ByVal channel As Short) As Short
+        channel = Math.Floor(channel / 51)
+        Return channel
     End Function
 
     ''' <summary>
